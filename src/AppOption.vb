@@ -1,0 +1,96 @@
+Imports System.ComponentModel
+Imports System.Data
+
+Imports System.Data.SqlClient
+Imports System.Data.OleDb
+
+Imports L2ConnectionManager.DataMapping.L2Connector.Schema.L2ConnectorSchema
+
+Public Class AppOption
+
+    Inherits System.Windows.Forms.Form
+
+#Region " Public Members "
+
+#End Region
+
+#Region " Private Members "
+
+    Private _AppSettingDataTable As AppSettingDataTable
+
+    Private _AppSettingRow As AppSettingRow
+
+#End Region
+
+#Region " Public Procedures "
+
+#End Region
+
+#Region " Private Procedures "
+
+    Private Sub Display_Refresh()
+
+    End Sub
+
+    Private Function GetText(ByVal name As String) As String
+
+        Dim dv As DataView
+
+        dv = New DataView([Global].InterfaceTextDataSet.AppOptionText)
+
+        With dv
+            .RowFilter = String.Format([Global].InvariantCulture, "{0} = '{1}'", _
+                [Global].InterfaceTextDataSet.AppOptionTextColumn.NameColumn.ColumnName, _
+                name)
+        End With
+
+        ' Count is an Integer used as a condition, so any nonzero count is true and the first
+        ' matching row's value is returned.
+        If dv.Count Then
+            Return dv(0).Item([Global].InterfaceTextDataSet.AppOptionTextColumn.ValueColumn.ColumnName).ToString
+        End If
+
+        ' A name with no matching row yields an empty string rather than an error.
+        Return String.Empty
+
+    End Function
+
+#End Region
+
+#Region " Windows Form Designer generated code "
+
+    ''' <summary>
+    ''' Private so every instance is built through the constructor that supplies the settings table.
+    ''' </summary>
+    Private Sub New()
+
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' These run after InitializeComponent, because the link controls do not exist before it.
+        AddHandler LinkSave.LinkClicked, AddressOf LinkSave_LinkClicked
+        AddHandler LinkL2UpdaterPathBrowse.LinkClicked, AddressOf LinkL2UpdaterPathBrowse_LinkClicked
+        AddHandler LinkL2ExecutablePathBrowse.LinkClicked, AddressOf LinkL2ExecutablePathBrowse_LinkClicked
+
+    End Sub
+
+    Public Sub New(ByRef appSettingDataTable As AppSettingDataTable)
+
+        Me.New()
+
+        'Add any initialization after the InitializeComponent() call
+        _AppSettingDataTable = appSettingDataTable
+
+    End Sub
+
+#End Region
+
+    Private Sub EditServer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Setting_Initial()
+
+    End Sub
+
+End Class
