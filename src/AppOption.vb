@@ -32,6 +32,61 @@ Public Class AppOption
 
     End Sub
 
+    ''' <summary>
+    ''' The settings row is the table's row 0, added when the table is empty.
+    ''' </summary>
+    Private Sub Setting_Initial()
+
+        If _AppSettingDataTable.Count = 0 Then
+            _AppSettingDataTable.Rows.Add(_AppSettingDataTable.NewAppSettingRow())
+        End If
+        _AppSettingRow = CType(_AppSettingDataTable.Rows(0), AppSettingRow)
+
+        Me.Text = GetText("Title")
+        TextBoxL2ExecutablePath.Text = _AppSettingRow.L2ExecutablePath
+        TextBoxL2UpdaterPath.Text = _AppSettingRow.L2UpdaterPath
+        CheckBoxMinimizeOnConnect.Checked = _AppSettingRow.MinimizeOnConnect
+        CheckBoxAutoConnect.Checked = _AppSettingRow.AutoConnect
+
+        Display_Refresh()
+
+    End Sub
+
+    ''' <summary>
+    ''' Lets the user choose a program; the stand-ins are scripts, so all files are offered too.
+    ''' </summary>
+    Private Sub BrowseProgram(ByVal pathTextBox As TextBox)
+
+        Dim programDialog As New OpenFileDialog()
+        programDialog.Filter = "Program (*.exe)|*.exe|All files (*.*)|*.*"
+        If programDialog.ShowDialog(Me) = DialogResult.OK Then
+            pathTextBox.Text = programDialog.FileName
+        End If
+
+    End Sub
+
+    Private Sub LinkSave_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+
+        _AppSettingRow.L2ExecutablePath = TextBoxL2ExecutablePath.Text
+        _AppSettingRow.L2UpdaterPath = TextBoxL2UpdaterPath.Text
+        _AppSettingRow.MinimizeOnConnect = CheckBoxMinimizeOnConnect.Checked
+        _AppSettingRow.AutoConnect = CheckBoxAutoConnect.Checked
+        Me.Close()
+
+    End Sub
+
+    Private Sub LinkL2ExecutablePathBrowse_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+
+        BrowseProgram(TextBoxL2ExecutablePath)
+
+    End Sub
+
+    Private Sub LinkL2UpdaterPathBrowse_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+
+        BrowseProgram(TextBoxL2UpdaterPath)
+
+    End Sub
+
     Private Function GetText(ByVal name As String) As String
 
         Dim dv As DataView

@@ -15,6 +15,20 @@ Public Class Connecting
 
 #End Region
 
+#Region " Public Properties "
+
+    ''' <summary>
+    ''' The message shown, painted at once since the caller keeps the UI thread busy.
+    ''' </summary>
+    Public WriteOnly Property StatusMessage() As String
+        Set(ByVal value As String)
+            LabelMessage.Text = value
+            LabelMessage.Refresh()
+        End Set
+    End Property
+
+#End Region
+
 #Region " Windows Form Designer generated code "
 
     Public Sub New()

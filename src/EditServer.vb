@@ -63,6 +63,55 @@ Public Class EditServer
         Me.Display_Refresh()
     End Sub
 
+    ''' <summary>
+    ''' Save is enabled only while both the name and the address are filled.
+    ''' </summary>
+    Private Sub Display_Refresh()
+        Me.LinkSave.Enabled = Me.TextBoxServerName.Text.Length > 0 AndAlso Me.TextBoxIpAddress.Text.Length > 0
+    End Sub
+
+    ''' <summary>
+    ''' Editing fills the boxes from the row; adding leaves them empty.
+    ''' </summary>
+    Private Sub Setting_Initial()
+        If Me._ServerRow Is Nothing Then
+            Me.Text = GetText("TitleAdd")
+        Else
+            Me.Text = GetText("TitleEdit")
+            Me.TextBoxServerName.Text = Me._ServerRow.Name
+            Me.TextBoxIpAddress.Text = Me._ServerRow.IpAddress
+            Me.TextBoxIconPath.Text = Me._ServerRow.Icon
+            Me.TextBoxNewsFeedUrl.Text = Me._ServerRow.NewsFeedUrl
+            Me.CheckBoxFavorite.Checked = Me._ServerRow.IsFavorite
+        End If
+
+        Me.Display_Refresh()
+    End Sub
+
+#End Region
+
+#Region " Link Action "
+
+    Private Sub LinkSave_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        Dim serverRow As L2ConnectorSchema.ServerRow = Me._ServerRow
+        If serverRow Is Nothing Then serverRow = Me._ServerDataTable.NewServerRow()
+
+        serverRow.Name = Me.TextBoxServerName.Text
+        serverRow.IpAddress = Me.TextBoxIpAddress.Text
+        serverRow.Icon = Me.TextBoxIconPath.Text
+        serverRow.NewsFeedUrl = Me.TextBoxNewsFeedUrl.Text
+        serverRow.IsFavorite = Me.CheckBoxFavorite.Checked
+
+        If Me._ServerRow Is Nothing Then Me._ServerDataTable.Rows.Add(serverRow)
+        Me.Close()
+    End Sub
+
+    Private Sub LinkIconBrowse_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        Dim iconDialog As New OpenFileDialog()
+        iconDialog.Filter = "Icon (*.ico)|*.ico"
+        If iconDialog.ShowDialog(Me) = DialogResult.OK Then Me.TextBoxIconPath.Text = iconDialog.FileName
+    End Sub
+
 #End Region
 
 #Region " Text Setup "

@@ -81,6 +81,19 @@ Public Class Form1
         Setting_Initial()
     End Sub
 
+    ''' <summary>
+    ''' Binds the tree, which selects the default server, and starts the auto-connect countdown.
+    ''' </summary>
+    Private Sub Setting_Initial()
+        Control_TreeViewServer_DataSource()
+        Display_Refresh()
+
+        If AppSettingRow.AutoConnect AndAlso TreeViewServer.SelectedNode IsNot Nothing Then
+            Timer1.Interval = 1000
+            Timer1.Start()
+        End If
+    End Sub
+
 #End Region
 
 #Region " Form Resize "
@@ -146,6 +159,18 @@ Public Class Form1
         Control_TreeViewServer_DataSource()
     End Sub
 
+    Private Sub LinkServerEdit_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        LoadChildForm(New EditServer(SelectedServerRow))
+        Save_Config()
+        Control_TreeViewServer_DataSource()
+    End Sub
+
+    Private Sub LinkServerDelete_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        L2ConnectorDataSet.Server.Rows.Remove(SelectedServerRow)
+        Save_Config()
+        Control_TreeViewServer_DataSource()
+    End Sub
+
     Private Sub LinkUpdateL2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkUpdateL2.LinkClicked
         UpdateL2Client()
     End Sub
@@ -163,6 +188,151 @@ Public Class Form1
 
     Private Sub TreeViewServer_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TreeViewServer.DoubleClick
         ConnectToServer()
+    End Sub
+
+#End Region
+
+#Region " Server Selection "
+
+    ''' <summary>
+    ''' One tree node per Server row, and a tray menu item per favorite. The default server is
+    ''' selected again.
+    ''' </summary>
+    Private Sub Control_TreeViewServer_DataSource()
+        Dim trayMenu As New ContextMenu()
+        Dim defaultServerView As New DataView(L2ConnectorDataSet.Server)
+
+        TreeViewServer.Nodes.Clear()
+        For Each serverRow As ServerRow In L2ConnectorDataSet.Server.Rows
+            TreeViewServer.Nodes.Add(serverRow.Name).Tag = serverRow
+            If serverRow.IsFavorite Then trayMenu.MenuItems.Add(serverRow.Name, AddressOf MenuItem_Click)
+        Next
+        trayMenu.MenuItems.Add(GetText("MenuOpen"), AddressOf OpenApplication_Click)
+        trayMenu.MenuItems.Add(GetText("MenuExit"), AddressOf Exit_Click)
+        NotifyIcon1.ContextMenu = trayMenu
+
+        defaultServerView.RowFilter = String.Format(InvariantCulture, "{0} = True", L2ConnectorDataSet.ServerColumn.IsDefaultColumn.ColumnName)
+        If defaultServerView.Count > 0 Then SelectServer(defaultServerView.Item(0)(L2ConnectorDataSet.ServerColumn.NameColumn.ColumnName).ToString())
+    End Sub
+
+    ''' <summary>
+    ''' Selects the tree node of the server with that name.
+    ''' </summary>
+    Private Sub SelectServer(ByVal name As String)
+        For Each node As TreeNode In TreeViewServer.Nodes
+            If node.Text = name Then TreeViewServer.SelectedNode = node
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The selected server becomes the only default one, and its news feed is shown.
+    ''' </summary>
+    Private Sub SelectServer()
+        If TreeViewServer.SelectedNode Is Nothing Then Return
+        Dim news As New StringBuilder()
+
+        For Each serverRow As ServerRow In L2ConnectorDataSet.Server.Rows
+            serverRow.IsDefault = serverRow Is SelectedServerRow
+        Next
+
+        If SelectedServerRow.NewsFeedUrl.Length > 0 Then
+            With [Global].GetRssFeed(SelectedServerRow.NewsFeedUrl)
+                If .Tables.Contains("item") Then
+                    For Each item As DataRow In .Tables("item").Rows
+                        news.AppendFormat(InvariantCulture, "{0}{2}{1}{2}{2}", item("title"), item("description"), Environment.NewLine)
+                    Next
+                End If
+            End With
+        End If
+        TextBoxNewsFeed.Text = news.ToString()
+    End Sub
+
+    Private ReadOnly Property SelectedServerRow() As ServerRow
+        Get
+            If TreeViewServer.SelectedNode Is Nothing Then Return Nothing
+            Return DirectCast(TreeViewServer.SelectedNode.Tag, ServerRow)
+        End Get
+    End Property
+
+#End Region
+
+#Region " Display Refresh "
+
+    ''' <summary>
+    ''' The server links are enabled only while a server is selected, whose name and icon the
+    ''' status bar shows.
+    ''' </summary>
+    Private Sub Display_Refresh()
+        Dim serverRow As ServerRow = SelectedServerRow
+
+        LinkConnect.Enabled = serverRow IsNot Nothing
+        LinkServerEdit.Enabled = serverRow IsNot Nothing
+        LinkServerDelete.Enabled = serverRow IsNot Nothing
+
+        StatusBarMessage.Text = String.Empty
+        StatusBarMessage.Icon = Nothing
+        If serverRow Is Nothing Then Return
+        StatusBarMessage.Text = serverRow.Name
+        If File.Exists(serverRow.Icon) Then StatusBarMessage.Icon = New Icon(serverRow.Icon)
+    End Sub
+
+#End Region
+
+#Region " Auto Connect "
+
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+        _AutoConnectTicker -= 1
+        StatusBarMessage.Text = String.Format(InvariantCulture, GetText("AutoConnectCountdown"), _AutoConnectTicker)
+        If _AutoConnectTicker <= 0 Then ConnectToServer()
+    End Sub
+
+    Private Sub Timer_Stop()
+        Timer1.Stop()
+    End Sub
+
+#End Region
+
+#Region " Connect To Server "
+
+    ''' <summary>
+    ''' Points the login host names at the selected server and starts the L2 client.
+    ''' </summary>
+    Private Sub ConnectToServer()
+        Timer_Stop()
+        Dim serverRow As ServerRow = SelectedServerRow
+        If serverRow Is Nothing Then Return
+
+        If L2ConnectorDataSet.AppSetting.Count = 0 OrElse AppSettingRow.L2ExecutablePath.Length = 0 Then
+            MsgBox(GetText("ErrorL2ExecutableNotspecified"), MsgBoxStyle.Exclamation, "L2 executable not specified")
+            Return
+        End If
+
+        If _L2ClientThread IsNot Nothing AndAlso _L2ClientThread.IsAlive Then Return
+
+        Dim connectingForm As New Connecting()
+        connectingForm.Show()
+        Try
+            connectingForm.StatusMessage = String.Format(InvariantCulture, "Resolving {0}", serverRow.IpAddress)
+            Dim ipAddresses As IPAddress() = [Global].ResolveHost(serverRow.IpAddress)
+            If ipAddresses Is Nothing Then Return
+
+            connectingForm.StatusMessage = String.Format(InvariantCulture, "Checking {0}", serverRow.Name)
+            If Not [Global].GetHostOnlineStatus(ipAddresses, 2106) Then
+                MsgBox(GetText("ErrorServerOffline"), MsgBoxStyle.Exclamation, "Server offline")
+                Return
+            End If
+
+            connectingForm.StatusMessage = "Updating hosts file"
+            If Not UpdateHostFile(serverRow, ipAddresses(0)) Then Return
+
+            connectingForm.StatusMessage = "Starting lineage2.exe"
+            _L2ClientThread = New Thread(AddressOf Run_L2Client)
+            _L2ClientThread.Start()
+
+            If AppSettingRow.MinimizeOnConnect Then Me.WindowState = FormWindowState.Minimized
+        Finally
+            connectingForm.Close()
+        End Try
     End Sub
 
 #End Region
@@ -228,7 +398,7 @@ Public Class Form1
                 .WaitForExit()
             End With
         Catch ex As Win32Exception
-            MsgBox(String.Format(InvariantCulture, "{0}.{1}{2}", ex.Message, Environment.NewLine, AppSettingRow.L2ExecutablePath), MsgBoxStyle.Critical, "Error")
+            MsgBox(String.Format(InvariantCulture, "{0}.{1}{2}", ex.Message, Environment.NewLine, fileName), MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 
@@ -239,6 +409,11 @@ Public Class Form1
     ''' <summary>
     ''' Method for executing L2 Client.
     ''' </summary>
+    Private Sub Run_L2Client()
+        Thread.CurrentThread.Name = "L2 Client"
+        Run(AppSettingRow.L2ExecutablePath)
+    End Sub
+
     Private Sub Run_L2ClientUpdate()
         Thread.CurrentThread.Name = "L2 Client Update"
         Run(AppSettingRow.L2UpdaterPath)
