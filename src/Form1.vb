@@ -63,7 +63,7 @@ Public Class Form1
 #Region " Form Close "
 
     Private Sub Form1_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Closing is refused while the updater thread runs. Settings are saved only when the form
+        ' Closing is refused while the client's or the updater's thread runs. Settings are saved only when the form
         ' actually closes.
         If _L2ClientThread IsNot Nothing AndAlso _L2ClientThread.IsAlive Then
             e.Cancel = True
@@ -169,6 +169,7 @@ Public Class Form1
         L2ConnectorDataSet.Server.Rows.Remove(SelectedServerRow)
         Save_Config()
         Control_TreeViewServer_DataSource()
+        Display_Refresh()
     End Sub
 
     Private Sub LinkUpdateL2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkUpdateL2.LinkClicked
