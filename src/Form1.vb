@@ -63,8 +63,8 @@ Public Class Form1
 #Region " Form Close "
 
     Private Sub Form1_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Closing is refused while the client's or the updater's thread runs. Settings are saved only when the form
-        ' actually closes.
+        ' Closing is refused while the client's or the updater's thread runs. Settings are saved only
+        ' when the form actually closes.
         If _L2ClientThread IsNot Nothing AndAlso _L2ClientThread.IsAlive Then
             e.Cancel = True
             Return
