@@ -229,15 +229,16 @@ Public Class Form1
     ''' The selected server becomes the only default one, and its news feed is shown.
     ''' </summary>
     Private Sub SelectServer()
-        If TreeViewServer.SelectedNode Is Nothing Then Return
+        Dim selectedRow As ServerRow = SelectedServerRow
+        If selectedRow Is Nothing Then Return
         Dim news As New StringBuilder()
 
         For Each serverRow As ServerRow In L2ConnectorDataSet.Server.Rows
-            serverRow.IsDefault = serverRow Is SelectedServerRow
+            serverRow.IsDefault = serverRow Is selectedRow
         Next
 
-        If SelectedServerRow.NewsFeedUrl.Length > 0 Then
-            With [Global].GetRssFeed(SelectedServerRow.NewsFeedUrl)
+        If selectedRow.NewsFeedUrl.Length > 0 Then
+            With [Global].GetRssFeed(selectedRow.NewsFeedUrl)
                 If .Tables.Contains("item") Then
                     For Each item As DataRow In .Tables("item").Rows
                         news.AppendFormat(InvariantCulture, "{0}{2}{1}{2}{2}", item("title"), item("description"), Environment.NewLine)

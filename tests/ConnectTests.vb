@@ -44,7 +44,7 @@ Public Class ConnectTests
             Assert.Equal({"Server offline"}, Windows(Sub() Click(form.LinkConnect)))
 
             Assert.Equal(OtherLines, Hosts(form))
-            Assert.Null(Field(form, "_L2ClientThread").GetValue(form))
+            Assert.Null(Field("_L2ClientThread").GetValue(form))
         End Using
     End Sub
 
@@ -67,7 +67,7 @@ Public Class ConnectTests
         Using form As Form1 = NewForm1(Server("Alpha", isDefault:=True) & Settings(autoConnect:=True), OtherLines)
             form.Show()
             Assert.True(form.Timer1.Enabled)
-            Field(form, "_AutoConnectTicker").SetValue(form, 2)
+            Field("_AutoConnectTicker").SetValue(form, 2)
 
             WithLoginServer(Sub() Assert.True(WaitFor(Function() Hosts(form).Contains("l2authd"))))
 

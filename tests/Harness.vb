@@ -29,14 +29,14 @@ Friend Module Harness
         ' The program's folder, where config/interfacetext.config lies, is this one, not the test host's.
         GetType([Global]).GetField("_Application_Dir", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, AppDomain.CurrentDomain.BaseDirectory)
         Dim form As New Form1()
-        Field(form, "_ConfigFile").SetValue(form, Path.Combine(folder, "l2connector.config"))
-        Field(form, "_HostFile").SetValue(form, Path.Combine(folder, "hosts"))
+        Field("_ConfigFile").SetValue(form, Path.Combine(folder, "l2connector.config"))
+        Field("_HostFile").SetValue(form, Path.Combine(folder, "hosts"))
         Environment.SetEnvironmentVariable("L2_HOSTS_FILE", Path.Combine(folder, "hosts"))
         Environment.SetEnvironmentVariable("L2_STANDIN_LOG", Path.Combine(folder, "standin.log"))
         Return form
     End Function
 
-    Friend Function Field(ByVal form As Form1, ByVal name As String) As FieldInfo
+    Friend Function Field(ByVal name As String) As FieldInfo
         Return GetType(Form1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
     End Function
 
@@ -53,7 +53,7 @@ Friend Module Harness
 
     Friend Function SavedConfig(ByVal form As Form1) As XmlDocument
         Dim document As New XmlDocument()
-        document.Load(CStr(Field(form, "_ConfigFile").GetValue(form)))
+        document.Load(CStr(Field("_ConfigFile").GetValue(form)))
         Return document
     End Function
 
@@ -62,7 +62,7 @@ Friend Module Harness
     End Function
 
     Friend Function Hosts(ByVal form As Form1) As String
-        Return File.ReadAllText(CStr(Field(form, "_HostFile").GetValue(form)))
+        Return File.ReadAllText(CStr(Field("_HostFile").GetValue(form)))
     End Function
 
     Friend Function StandInLog() As String
