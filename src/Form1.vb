@@ -63,14 +63,15 @@ Public Class Form1
 #Region " Form Close "
 
     Private Sub Form1_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Closing is refused while the client's or the updater's thread runs. Settings are saved only
-        ' when the form actually closes.
+        ' Closing is refused while the client's or the updater's thread runs. Settings are saved, and
+        ' the tray icon is hidden, only when the form actually closes.
         If _L2ClientThread IsNot Nothing AndAlso _L2ClientThread.IsAlive Then
             e.Cancel = True
             Return
         End If
 
         Save_Config()
+        NotifyIcon1.Visible = False
     End Sub
 
 #End Region
@@ -170,6 +171,7 @@ Public Class Form1
         Save_Config()
         Control_TreeViewServer_DataSource()
         Display_Refresh()
+        TextBoxNewsFeed.Clear()
     End Sub
 
     Private Sub LinkUpdateL2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkUpdateL2.LinkClicked
@@ -203,6 +205,8 @@ Public Class Form1
         Dim trayMenu As New ContextMenu()
         Dim defaultServerView As New DataView(L2ConnectorDataSet.Server)
 
+        ' Clearing a selected node would select the next one, and make it the default.
+        TreeViewServer.SelectedNode = Nothing
         TreeViewServer.Nodes.Clear()
         For Each serverRow As ServerRow In L2ConnectorDataSet.Server.Rows
             TreeViewServer.Nodes.Add(serverRow.Name).Tag = serverRow

@@ -49,6 +49,7 @@ Public Class MainWindowTests
 
             items(2).PerformClick()
             Assert.False(form.Visible)
+            Assert.False(form.NotifyIcon1.Visible)
             Assert.Equal({"true", "false"}, SavedServers(form, "IsDefault"))
         End Using
     End Sub
