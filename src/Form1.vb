@@ -385,6 +385,8 @@ Public Class Form1
         AddHandler childForm.Closing, AddressOf ChildForm_Closing
         ' ShowDialog blocks, so callers save the config only after the dialog has closed.
         childForm.ShowDialog()
+        ' A closed modal form is hidden, not disposed, so its handles are released here.
+        childForm.Dispose()
     End Sub
 
 #End Region
@@ -490,11 +492,11 @@ Public Class Form1
         End With
         reader = Nothing
 
-        If Not authFlag Then
+        If Not authFlag AndAlso Not serverRow.Name = "- Live Server -" Then
             result.AppendFormat(InvariantCulture, auth & Environment.NewLine, ipAddress)
         End If
 
-        If Not testauthFlag Then
+        If Not testauthFlag AndAlso Not serverRow.Name = "- Live Server -" Then
             result.AppendFormat(InvariantCulture, testauth & Environment.NewLine, ipAddress)
         End If
 

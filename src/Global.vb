@@ -8,10 +8,11 @@ Friend Class [Global]
     Public Shared Function GetRssFeed(ByVal url As String) As DataSet
         Dim rssDataSet As New DataSet()
         Try
-            ' A missing file gives an empty data set instead of an exception; other read
-            ' errors still propagate.
+            ' A missing file or a feed site that can't be reached gives an empty data set
+            ' instead of an exception; other read errors still propagate.
             rssDataSet.ReadXml(url, XmlReadMode.Auto)
         Catch fnex As FileNotFoundException
+        Catch wex As WebException
         End Try
 
         Return rssDataSet
@@ -33,7 +34,7 @@ Friend Class [Global]
                     Exit For
                 End If
             Catch se As System.Net.Sockets.SocketException
-                Return False
+                ' This address refuses or times out: the next one is tried.
             Finally
                 ' Runs on every path, including the early Return True and the catch, so no
                 ' socket is left open.

@@ -46,6 +46,9 @@ Public Class ConnectTests
             Assert.Equal(OtherLines, Hosts(form))
             Assert.Null(Field("_L2ClientThread").GetValue(form))
         End Using
+
+        ' A later address of the host still answers when the first refuses.
+        WithLoginServer(Sub() Assert.True([Global].GetHostOnlineStatus({Net.IPAddress.Parse("127.0.0.2"), Net.IPAddress.Loopback}, 2106)))
     End Sub
 
     <Fact>

@@ -21,7 +21,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub SelectingAnotherServerMakesItTheSavedDefault()
-        Using form As Form1 = NewForm1(Server("Alpha") & Server("Beta", isDefault:=True, newsFeedUrl:=Path.GetTempFileName() & ".missing"))
+        Using form As Form1 = NewForm1(Server("Alpha", newsFeedUrl:="http://127.0.0.1:1/feed.xml") & Server("Beta", isDefault:=True, newsFeedUrl:=Path.GetTempFileName() & ".missing"))
             form.Show()
 
             form.TreeViewServer.SelectedNode = form.TreeViewServer.Nodes(0)
