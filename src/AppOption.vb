@@ -142,7 +142,7 @@ Public Class AppOption
 
 #End Region
 
-    Private Sub EditServer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AppOption_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Setting_Initial()
 
