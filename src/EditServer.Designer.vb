@@ -17,7 +17,7 @@ Partial Class EditServer
     Friend WithEvents LabelIPAddress As System.Windows.Forms.Label
     Friend WithEvents LinkSave As System.Windows.Forms.LinkLabel
     Friend WithEvents LinkIconBrowse As System.Windows.Forms.LinkLabel
-    Friend WithEvents LabelL2Updater As System.Windows.Forms.Label
+    Friend WithEvents LabelIcon As System.Windows.Forms.Label
     Friend WithEvents TextBoxIconPath As System.Windows.Forms.TextBox
     Friend WithEvents CheckBoxFavorite As System.Windows.Forms.CheckBox
     Friend WithEvents TextBoxNewsFeedUrl As System.Windows.Forms.TextBox
@@ -38,7 +38,7 @@ Partial Class EditServer
         Me.LinkSave = New System.Windows.Forms.LinkLabel
         Me.LinkIconBrowse = New System.Windows.Forms.LinkLabel
         Me.TextBoxIconPath = New System.Windows.Forms.TextBox
-        Me.LabelL2Updater = New System.Windows.Forms.Label
+        Me.LabelIcon = New System.Windows.Forms.Label
         Me.CheckBoxFavorite = New System.Windows.Forms.CheckBox
         Me.TextBoxNewsFeedUrl = New System.Windows.Forms.TextBox
         Me.LabelNewsFeedUrl = New System.Windows.Forms.Label
@@ -112,14 +112,14 @@ Partial Class EditServer
         Me.TextBoxIconPath.TabStop = False
         Me.TextBoxIconPath.Text = ""
         '
-        'LabelL2Updater
+        'LabelIcon
         '
-        Me.LabelL2Updater.BackColor = System.Drawing.Color.Transparent
-        Me.LabelL2Updater.Location = New System.Drawing.Point(8, 61)
-        Me.LabelL2Updater.Name = "LabelL2Updater"
-        Me.LabelL2Updater.TabIndex = 15
-        Me.LabelL2Updater.Text = "Icon:"
-        Me.LabelL2Updater.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LabelIcon.BackColor = System.Drawing.Color.Transparent
+        Me.LabelIcon.Location = New System.Drawing.Point(8, 61)
+        Me.LabelIcon.Name = "LabelIcon"
+        Me.LabelIcon.TabIndex = 15
+        Me.LabelIcon.Text = "Icon:"
+        Me.LabelIcon.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'CheckBoxFavorite
         '
@@ -158,7 +158,7 @@ Partial Class EditServer
         Me.Controls.Add(Me.CheckBoxFavorite)
         Me.Controls.Add(Me.LinkIconBrowse)
         Me.Controls.Add(Me.TextBoxIconPath)
-        Me.Controls.Add(Me.LabelL2Updater)
+        Me.Controls.Add(Me.LabelIcon)
         Me.Controls.Add(Me.LinkSave)
         Me.Controls.Add(Me.TextBoxIpAddress)
         Me.Controls.Add(Me.TextBoxServerName)
