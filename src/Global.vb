@@ -49,8 +49,8 @@ Friend Class [Global]
             Return Dns.Resolve(hostName).AddressList
         Catch se As Sockets.SocketException
             MsgBox("Message : " & se.Message)
-        Catch one As ArgumentNullException
-            MsgBox("Message : " & one.Message)
+        Catch ane As ArgumentNullException
+            MsgBox("Message : " & ane.Message)
         Catch nre As NullReferenceException
             MsgBox("Message : " & nre.Message)
         Catch ex As Exception
